@@ -656,7 +656,7 @@ Public Class Form1
         ' a network.
         Try
 
-            Dim cville_req As HttpWebRequest = HttpWebRequest.Create("https://updates.example/save-editor/version")
+            Dim cville_req As HttpWebRequest = HttpWebRequest.Create(My.Settings.UpdateUrl)
             Dim cville_resp As HttpWebResponse = cville_req.GetResponse
             Dim cville_rstream As New StreamReader(cville_resp.GetResponseStream)
             version = cville_rstream.ReadToEnd
