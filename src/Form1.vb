@@ -126,7 +126,7 @@ Public Class Form1
     Private offset_no_crash_after_unlock As Integer = &H51
 
 
-    Private check_save As Integer
+    Private check_save As String
     Private lives As Byte
     Private start_powerup As Byte
     Private start_as As Byte
@@ -256,6 +256,7 @@ Public Class Form1
             ToolStripLabel1.Text = "Selected slot " & Save_Slot + 1 & " is empty"
             ToolStripLabel2.Text = "You can copy and paste another Slot"
             Me.ToggleControls(False)
+            Me.ComboBox11.SelectedIndex = 0
             Me.ComboBox12.SelectedIndex = 0
             Me.NumericUpDown1.Value = 1
             Return
