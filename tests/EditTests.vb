@@ -1,5 +1,3 @@
-Imports NSMBUD_SE
-
 Public Class EditTests
     ''' <summary>The main copy and the quick copy of the slot at i, as they are in the file.</summary>
     Private Function Copies(file As String, i As Integer) As Byte()()

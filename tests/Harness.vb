@@ -1,5 +1,3 @@
-Imports NSMBUD_SE
-
 ''' <summary>
 ''' Builds sample saves, opens them through Browse as a user would, and answers the dialogs that
 ''' the program asks on the way.

@@ -1,5 +1,3 @@
-Imports NSMBUD_SE
-
 Public Class LoadTests
     <Fact>
     Sub BrowseBacksUpTheFileAndShowsSlotOne()

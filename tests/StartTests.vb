@@ -1,5 +1,3 @@
-Imports NSMBUD_SE
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class StartTests

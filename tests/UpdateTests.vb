@@ -1,6 +1,3 @@
-Imports System.Net
-Imports NSMBUD_SE
-
 Public Class UpdateTests
     ''' <summary>Serves one text at a free address on 127.0.0.1 and counts the requests.</summary>
     Private Class VersionServer
