@@ -65,11 +65,13 @@ Module Harness
         Return bytes.Skip(start).Take(count).ToArray()
     End Function
 
-    ''' <summary>Shows a new Form1 as the program starts it.</summary>
+    ''' <summary>Shows a new Form1 as the program starts it, and waits for its update check.</summary>
     Function ShowForm() As Form1
         Dim form As New Form1()
         form.Show()
-        Application.DoEvents()
+        Do
+            Application.DoEvents()
+        Loop While form.BackgroundWorker1.IsBusy
         Return form
     End Function
 

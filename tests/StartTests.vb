@@ -5,14 +5,15 @@ Public Class StartTests
     Sub StartOpensForm1WithItsPicturesAndIcon()
         Dim shown As Form1 = Nothing
         Dim pictures As New List(Of Object)
+        Dim boxes As Integer
         Dim timer As New Timer() With {.Interval = 100}
         AddHandler timer.Tick,
             Sub()
                 shown = Application.OpenForms.OfType(Of Form1)().FirstOrDefault()
-                If shown Is Nothing OrElse Not shown.Visible Then Return
+                If shown Is Nothing OrElse Not shown.Visible OrElse shown.BackgroundWorker1.IsBusy Then Return
                 timer.Stop()
                 pictures.AddRange({shown.Icon, shown.PictureBox1.Image, shown.Mushroom.Image, shown.Crown.Image})
-                pictures.Add(shown.GroupBox1.Controls.OfType(Of PictureBox)().Count())
+                boxes = shown.GroupBox1.Controls.OfType(Of PictureBox)().Count()
                 shown.Close()
             End Sub
         timer.Start()
@@ -21,7 +22,7 @@ Public Class StartTests
         timer.Dispose()
         Assert.Equal("NSMBUD-Save Editor 1.2 - by Jordan", shown.Text)
         Assert.All(pictures, Sub(p) Assert.NotNull(p))
-        Assert.Equal(10, pictures.Last())
+        Assert.Equal(10, boxes)
     End Sub
 
     <Fact>
