@@ -244,7 +244,7 @@ Public Class Form1
         ' 128.
         CheckBox2.Checked = False
 
-        If slot(Save_Slot) = 0 Then
+        If slot(0) = 0 Then
             'Empty Savegame
             'Disable all comboboxes. Disable Copy Button
             For Each pictureboxes As PictureBox In placeboxes
@@ -573,6 +573,7 @@ Public Class Form1
         reader = New BinaryReader(OpenFileDialog1.OpenFile, System.Text.Encoding.Default)
         bytes = reader.ReadBytes(reader.BaseStream.Length)
         reader.BaseStream.Position = Struct_One_quick
+        reader.Close()
 
         ' A nonzero first byte in the quick copy makes it the source; otherwise the main copy is
         ' read. Each branch fills the existing slot array in place, so arrays already held in
@@ -607,7 +608,6 @@ Public Class Form1
         ' The first four bytes, each as two-digit hex, must equal checksavegame before any slot is
         ' shown.
         check_save = (bytes(0).ToString("X2") & bytes(1).ToString("X2") & bytes(2).ToString("X2") & bytes(3).ToString("X2"))
-        reader.Close()
 
         For byte_Counter As Integer = 0 To Struct_Size
 
@@ -624,6 +624,12 @@ Public Class Form1
 
 
         Else
+            ' The slots and datei now belong to this file, so nothing may be edited or saved.
+            RadioButton1.Enabled = False
+            RadioButton2.Enabled = False
+            RadioButton3.Enabled = False
+            btn_paste.Enabled = False
+            Me.ToggleControls(False)
             MsgBox("Unknown File")
             Exit Sub
 
@@ -661,6 +667,7 @@ Public Class Form1
             Dim cville_resp As HttpWebResponse = cville_req.GetResponse
             Dim cville_rstream As New StreamReader(cville_resp.GetResponseStream)
             version = cville_rstream.ReadToEnd
+            cville_resp.Close()
 
             ' Any response text that does not contain the running ProductVersion counts as a newer
             ' version.

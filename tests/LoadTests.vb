@@ -22,13 +22,17 @@ Public Class LoadTests
     End Sub
 
     <Fact>
-    Sub AnotherHeaderIsAnUnknownFile()
+    Sub AnotherHeaderIsAnUnknownFileThatCannotBeSaved()
         Dim bytes As Byte() = SampleSave()
         Array.Copy(New Byte() {&HAB, &HCD, &HEF, 1}, bytes, 4)
-        Using form As Form1 = ShowForm()
-            Dim asked As List(Of String) = Browse(form, WriteSave(bytes))
+        Dim file As String = Nothing
+        Using form As Form1 = Open(SampleSave(), file)
+            form.RadioButton2.Checked = True
+            System.IO.File.WriteAllBytes(file, bytes)
+            Dim asked As List(Of String) = Browse(form, file)
             Assert.Equal("Unknown File", asked.Last())
             Assert.False(form.RadioButton1.Enabled OrElse form.RadioButton2.Enabled OrElse form.RadioButton3.Enabled)
+            Assert.False(form.Button2.Enabled)
         End Using
     End Sub
 
@@ -52,7 +56,10 @@ Public Class LoadTests
     <Fact>
     Sub SelectingASlotShowsItsValues()
         Dim file As String = Nothing
-        Using form As Form1 = Open(SampleSave(), file)
+        Dim bytes As Byte() = SampleSave()
+        ' A slot with no coins is still a save.
+        bytes(SlotAt(2) + 2) = 0
+        Using form As Form1 = Open(bytes, file)
             Assert.Equal("Is Quick Save slot: yes", form.ToolStripLabel2.Text)
             Assert.False(form.CheckBox1.Checked)
 
