@@ -20,11 +20,11 @@ Public Class SaveEdit
         Dim polynomial As UInteger = &HEDB88320UI
         table = New UInteger(255) {}
         Dim temp As UInteger = 0
-        For i As Integer = 0 To 0 + table.Length - 1
+        For i As Integer = 0 To table.Length - 1
             temp = CUInt(i)
             For j As Integer = 8 To 1 Step -1
                 If (temp And 1) = 1 Then
-                    temp = CUInt((temp >> 1) Xor polynomial)
+                    temp = (temp >> 1) Xor polynomial
                 Else
                     temp >>= 1
                 End If

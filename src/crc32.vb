@@ -8,11 +8,11 @@ Shared Sub New()
         table = New UInteger(255) {}
         Dim temp As UInteger = 0
         Dim i As UInteger, j As Integer
-        For i = CInt(0) To CUInt(table.Length - 1)
+        For i = 0 To CUInt(table.Length - 1)
             temp = i
             For j = 8 To 1 Step -1
                 If (temp And 1) = 1 Then
-                    temp = CUInt((temp >> 1) Xor poly)
+                    temp = (temp >> 1) Xor poly
                 Else
                     temp >>= 1
                 End If
@@ -23,10 +23,10 @@ Shared Sub New()
 Public Shared Function ComputeChecksum(ByVal bytes As Byte()) As UInteger
         Dim crc As UInteger = &HFFFFFFFFUI
         Dim i As Integer, index As Byte
-        For i = CInt(0) To CInt(bytes.Length - 1)
+        For i = 0 To bytes.Length - 1
             ' The CRC's low byte, mixed with the input byte, picks the table entry.
             index = CByte((crc And &HFF) Xor bytes(i))
-            crc = CUInt((crc >> 8) Xor table(index))
+            crc = (crc >> 8) Xor table(index)
         Next
         ' Final inversion matches standard CRC-32, so empty input returns 0.
         Return Not crc
