@@ -399,7 +399,7 @@ Public Class Form1
 
         ' The box name without its two-letter prefix is the inventory index. "PB07" gives 7, which
         ' writes byte &H151 + 7 = &H158.
-        slots(Save_Slot)(CDbl(name.Remove(0, 2)) + offset_inventory) = value
+        slots(Save_Slot)(CInt(name.Remove(0, 2)) + offset_inventory) = value
 
     End Sub
 #End Region
@@ -425,70 +425,70 @@ Public Class Form1
     End Sub
 
 #Region "Fill Inventory"
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles Mushroom.Click
-        Dim downward As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
-        downward.Image = My.Resources.ResourceManager.GetObject("_0")
-        GetNewInvBytes(downward.Name, 0)
+    Private Sub Mushroom_Click(sender As Object, e As EventArgs) Handles Mushroom.Click
+        Dim placebox As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
+        placebox.Image = My.Resources.ResourceManager.GetObject("_0")
+        GetNewInvBytes(placebox.Name, 0)
 
     End Sub
     Private Sub FireFlower_Click(sender As Object, e As EventArgs) Handles FireFlower.Click
-        Dim downward As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
-        downward.Image = My.Resources.ResourceManager.GetObject("_1")
-        GetNewInvBytes(downward.Name, 1)
+        Dim placebox As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
+        placebox.Image = My.Resources.ResourceManager.GetObject("_1")
+        GetNewInvBytes(placebox.Name, 1)
 
     End Sub
     Private Sub SuperStar_Click(sender As Object, e As EventArgs) Handles SuperStar.Click
-        Dim downward As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
-        downward.Image = My.Resources.ResourceManager.GetObject("_2")
-        GetNewInvBytes(downward.Name, 2)
+        Dim placebox As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
+        placebox.Image = My.Resources.ResourceManager.GetObject("_2")
+        GetNewInvBytes(placebox.Name, 2)
 
     End Sub
     Private Sub IceFlower_Click(sender As Object, e As EventArgs) Handles IceFlower.Click
-        Dim downward As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
-        downward.Image = My.Resources.ResourceManager.GetObject("_3")
-        GetNewInvBytes(downward.Name, 3)
+        Dim placebox As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
+        placebox.Image = My.Resources.ResourceManager.GetObject("_3")
+        GetNewInvBytes(placebox.Name, 3)
 
     End Sub
     Private Sub PropellerMushroom_Click(sender As Object, e As EventArgs) Handles PropellerMushroom.Click
-        Dim downward As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
-        downward.Image = My.Resources.ResourceManager.GetObject("_5")
-        GetNewInvBytes(downward.Name, 5)
+        Dim placebox As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
+        placebox.Image = My.Resources.ResourceManager.GetObject("_5")
+        GetNewInvBytes(placebox.Name, 5)
 
     End Sub
     Private Sub MiniMushroom_Click(sender As Object, e As EventArgs) Handles MiniMushroom.Click
-        Dim downward As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
-        downward.Image = My.Resources.ResourceManager.GetObject("_6")
-        GetNewInvBytes(downward.Name, 6)
+        Dim placebox As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
+        placebox.Image = My.Resources.ResourceManager.GetObject("_6")
+        GetNewInvBytes(placebox.Name, 6)
 
     End Sub
     Private Sub PenguinSuit_Click(sender As Object, e As EventArgs) Handles PenguinSuit.Click
-        Dim downward As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
-        downward.Image = My.Resources.ResourceManager.GetObject("_7")
-        GetNewInvBytes(downward.Name, 7)
+        Dim placebox As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
+        placebox.Image = My.Resources.ResourceManager.GetObject("_7")
+        GetNewInvBytes(placebox.Name, 7)
 
     End Sub
     Private Sub SuperAcorn_Click(sender As Object, e As EventArgs) Handles SuperAcorn.Click
-        Dim downward As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
-        downward.Image = My.Resources.ResourceManager.GetObject("_8")
-        GetNewInvBytes(downward.Name, 8)
+        Dim placebox As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
+        placebox.Image = My.Resources.ResourceManager.GetObject("_8")
+        GetNewInvBytes(placebox.Name, 8)
 
     End Sub
     Private Sub PAcorn_Click(sender As Object, e As EventArgs) Handles PAcorn.Click
-        Dim downward As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
-        downward.Image = My.Resources.ResourceManager.GetObject("_9")
-        GetNewInvBytes(downward.Name, 9)
+        Dim placebox As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
+        placebox.Image = My.Resources.ResourceManager.GetObject("_9")
+        GetNewInvBytes(placebox.Name, 9)
 
     End Sub
     Private Sub Crown_Click(sender As Object, e As EventArgs) Handles Crown.Click
-        Dim downward As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
-        downward.Image = My.Resources.ResourceManager.GetObject("_14")
-        GetNewInvBytes(downward.Name, 14)
+        Dim placebox As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
+        placebox.Image = My.Resources.ResourceManager.GetObject("_14")
+        GetNewInvBytes(placebox.Name, 14)
 
     End Sub
     Private Sub Nichts_Click(sender As Object, e As EventArgs) Handles Nichts.Click
-        Dim downward As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
-        downward.Image = Nothing
-        GetNewInvBytes(downward.Name, 15)
+        Dim placebox As PictureBox = CType(DirectCast(DirectCast(sender, ToolStripMenuItem).Owner, ContextMenuStrip).SourceControl, PictureBox)
+        placebox.Image = Nothing
+        GetNewInvBytes(placebox.Name, 15)
 
     End Sub
 
@@ -508,9 +508,9 @@ Public Class Form1
     End Sub
     Sub PasteSave()
         Array.Copy(copybytes, slots(Save_Slot), Struct_Size + 1)
-        ' &H20 is the quick-save byte at its first-campaign position. Offset_Luigi_switch is not
+        ' This is the quick-save byte at its first-campaign position. Offset_Luigi_switch is not
         ' added here.
-        If copybytes(&H20) = 0 Then
+        If copybytes(offset_quicksave) = 0 Then
             IsSlotQuick(Save_Slot) = True
         Else
             IsSlotQuick(Save_Slot) = False
@@ -572,7 +572,6 @@ Public Class Form1
         check_save = 0
         reader = New BinaryReader(OpenFileDialog1.OpenFile, System.Text.Encoding.Default)
         bytes = reader.ReadBytes(reader.BaseStream.Length)
-        reader.BaseStream.Position = Struct_One_quick
         reader.Close()
 
         ' A nonzero first byte in the quick copy makes it the source; otherwise the main copy is
@@ -740,7 +739,7 @@ Public Class Form1
     Private Sub ToggleControls(state As Boolean)
         ' Enable or Disable the controls depending on the state
         For Each item In ControlsToToggle
-            CType(item, Control).Enabled = state
+            item.Enabled = state
         Next
     End Sub
 
